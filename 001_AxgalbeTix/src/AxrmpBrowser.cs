@@ -18,7 +18,7 @@ namespace AxgalbeTix
         /// Stays null until AttachInterfaces succeeds. Every public member checks it first and
         /// throws InvalidActiveXStateException rather than calling into an absent component.
         /// </summary>
-        private galbeTix._dalnorenBrowser ocx = null;
+        private galbeTix.dalnorenBrowser ocx = null;
 
 		/// <summary>
 		/// Kept in a field so the sink object lives as long as the connection that references it.
@@ -314,7 +314,7 @@ namespace AxgalbeTix
 			{
 				throw new AxHost.InvalidActiveXStateException("get_DocumentTitle", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			return ((string)(ocx.DocumentTitle));
+			return ((string)(ocx.get_DocumentTitle()));
 		}
 
 		/// <summary>Set the Licence Key to unlock the OCX Control.</summary>
@@ -558,7 +558,7 @@ namespace AxgalbeTix
                 eventMulticaster = new AxrmpBrowserEventMulticaster(this);
                 // The ocx passed here must already be set by AttachInterfaces. If it is null,
                 // construction throws and the empty catch hides it.
-                cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, eventMulticaster,  typeof(galbeTix.__dalnorenBrowser));
+                cookie = new AxHost.ConnectionPointCookie(this.ocx, eventMulticaster,  typeof(galbeTix.__dalnorenBrowser));
             }
             catch (System.Exception)
             {
@@ -589,7 +589,7 @@ namespace AxgalbeTix
 		{
 			try
 			{
-                ocx = (galbeTix._dalnorenBrowser)this.GetOcx();
+                ocx = (galbeTix.dalnorenBrowser)this.GetOcx();
 			}
 			catch (System.Exception)
 			{

@@ -130,5 +130,47 @@ namespace galbeTix
         [return: MarshalAs(UnmanagedType.BStr)]
         [DispId(0x68030080), MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern string get_DocumentTitle();
+        [SpecialName, MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern void _VtblGap7_482();
+        [DispId(0x6803005F)]
+        public virtual extern DispHTMLDocument Document { [DispId(0x6803005F), MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+        [DispId(0x6803005E)]
+        public virtual extern string bodyHTML { [DispId(0x6803005E), MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; [DispId(0x6803005E), MethodImpl(MethodImplOptions.InternalCall)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(0x6803005D)]
+        public virtual extern bool CSSHttp { [DispId(0x6803005D), MethodImpl(MethodImplOptions.InternalCall)] get; [DispId(0x6803005D), MethodImpl(MethodImplOptions.InternalCall)] [param: In] set; }
+        [DispId(0x6803005C)]
+        public virtual extern string CSSText { [DispId(0x6803005C), MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; [DispId(0x6803005C), MethodImpl(MethodImplOptions.InternalCall)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(0x6803005B)]
+        public virtual extern string BaseHREF { [DispId(0x6803005B), MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; [DispId(0x6803005B), MethodImpl(MethodImplOptions.InternalCall)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(0x6803005A)]
+        public virtual extern string allHTML { [DispId(0x6803005A), MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; [DispId(0x6803005A), MethodImpl(MethodImplOptions.InternalCall)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        [DispId(0x68030059)]
+        public virtual extern bool RespondToEvents { [DispId(0x68030059), MethodImpl(MethodImplOptions.InternalCall)] get; [DispId(0x68030059), MethodImpl(MethodImplOptions.InternalCall)] [param: In] set; }
+        [DispId(0x68030058)]
+        public virtual extern bool AllowMouseSelect { [DispId(0x68030058), MethodImpl(MethodImplOptions.InternalCall)] get; [DispId(0x68030058), MethodImpl(MethodImplOptions.InternalCall)] [param: In] set; }
+        [DispId(0x68030057)]
+        public virtual extern IHTMLElement CurrentElement { [DispId(0x68030057), MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; [DispId(0x68030057), MethodImpl(MethodImplOptions.InternalCall)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
+        [DispId(0x68030056)]
+        public virtual extern bool ShowRightClickClipboardmenu { [DispId(0x68030056), MethodImpl(MethodImplOptions.InternalCall)] get; [DispId(0x68030056), MethodImpl(MethodImplOptions.InternalCall)] [param: In] set; }
+        [DispId(0x6803007E)]
+        public virtual extern int Handle { [DispId(0x6803007E), MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [DispId(0x6803007F)]
+        public virtual extern ControlBorderStyle BorderStyle { [DispId(0x6803007F), MethodImpl(MethodImplOptions.InternalCall)] get; [DispId(0x6803007F), MethodImpl(MethodImplOptions.InternalCall)] [param: In] set; }
+        [DispId(1)]
+        public virtual extern event __dalnorenBrowser_HTMLClickEventHandler HTMLClick;
+        [DispId(2)]
+        public virtual extern event __dalnorenBrowser_HTMLRightClickEventHandler HTMLRightClick;
+        [DispId(3)]
+        public virtual extern event __dalnorenBrowser_CustomMenuClickEventHandler CustomMenuClick;
+        [DispId(4)]
+        public virtual extern event __dalnorenBrowser_CustomMenuBeforeClickEventHandler CustomMenuBeforeClick;
+        [DispId(5)]
+        public virtual extern event __dalnorenBrowser_ClipboardCopyCompletedEventHandler ClipboardCopyCompleted;
+        [DispId(6)]
+        public virtual extern event __dalnorenBrowser_ClipboardCopyBeforeBeginEventHandler ClipboardCopyBeforeBegin;
+        [DispId(8)]
+        public virtual extern event __dalnorenBrowser_ViewerErrorEventHandler ViewerError;
+        [DispId(7)]
+        public virtual extern event __dalnorenBrowser_FocusEventHandler Focus;
     }
 }

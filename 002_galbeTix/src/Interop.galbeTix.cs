@@ -274,36 +274,54 @@ namespace galbeTix {
     /// back still reach the control.
     /// </summary>
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_ClipboardCopyBeforeBeginEventHandler();
 
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_ClipboardCopyCompletedEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref br_Format Clip_Format);
 
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_CustomMenuBeforeClickEventHandler();
 
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_CustomMenuClickEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] ref string Name, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref short Index, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref bool Checked, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref bool Enabled);
 
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_FocusEventHandler();
 
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_HTMLClickEventHandler();
 
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_HTMLRightClickEventHandler();
 
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     public delegate void __dalnorenBrowser_ViewerErrorEventHandler([System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] ref int errNo, [System.Runtime.InteropServices.InAttribute()] [System.Runtime.InteropServices.OutAttribute()] [System.Runtime.InteropServices.MarshalAsAttribute(System.Runtime.InteropServices.UnmanagedType.BStr)] ref string errDesc);
+
+    /// <summary>
+    /// Managed view of the __dalnorenBrowser source interface: each event is added and removed
+    /// through __dalnorenBrowser_EventProvider, which subscribes a sink on the control's connection
+    /// point.
+    /// </summary>
+    [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(__dalnorenBrowser), typeof(__dalnorenBrowser_EventProvider))]
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public interface __dalnorenBrowser_Event {
+        
+        event __dalnorenBrowser_HTMLClickEventHandler HTMLClick;
+        
+        event __dalnorenBrowser_HTMLRightClickEventHandler HTMLRightClick;
+        
+        event __dalnorenBrowser_CustomMenuClickEventHandler CustomMenuClick;
+        
+        event __dalnorenBrowser_CustomMenuBeforeClickEventHandler CustomMenuBeforeClick;
+        
+        event __dalnorenBrowser_ClipboardCopyCompletedEventHandler ClipboardCopyCompleted;
+        
+        event __dalnorenBrowser_ClipboardCopyBeforeBeginEventHandler ClipboardCopyBeforeBegin;
+        
+        event __dalnorenBrowser_ViewerErrorEventHandler ViewerError;
+        
+        event __dalnorenBrowser_FocusEventHandler Focus;
+    }
 }
 
 #pragma warning restore 1591

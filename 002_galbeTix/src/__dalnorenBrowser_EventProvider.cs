@@ -74,6 +74,131 @@ namespace galbeTix
             global::System.GC.SuppressFinalize(this);
         }
         
+        /// <summary>
+        /// Called by Dispose: unadvises every sink still in the list and releases the connection
+        /// point, under the same lock as the add and remove methods.
+        /// </summary>
+        private void Finalize()
+        {
+            try
+            {
+                global::System.Threading.Monitor.Enter(this);
+                if ((m_ConnectionPoint != null))
+                {
+                    foreach (global::galbeTix.__dalnorenBrowser_SinkHelper sinkHelper in m_aEventSinkHelpers)
+                    {
+                        m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
+                    }
+                    global::System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                    m_ConnectionPoint = null;
+                    m_aEventSinkHelpers = null;
+                }
+            }
+            catch (global::System.Exception)
+            {
+            }
+            finally
+            {
+                global::System.Threading.Monitor.Exit(this);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_HTMLClickEventHandler global::galbeTix.__dalnorenBrowser_Event.HTMLClick
+        {
+            add
+            {
+                this.add_HTMLClick(value);
+            }
+            remove
+            {
+                this.remove_HTMLClick(value);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_HTMLRightClickEventHandler global::galbeTix.__dalnorenBrowser_Event.HTMLRightClick
+        {
+            add
+            {
+                this.add_HTMLRightClick(value);
+            }
+            remove
+            {
+                this.remove_HTMLRightClick(value);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_CustomMenuClickEventHandler global::galbeTix.__dalnorenBrowser_Event.CustomMenuClick
+        {
+            add
+            {
+                this.add_CustomMenuClick(value);
+            }
+            remove
+            {
+                this.remove_CustomMenuClick(value);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_CustomMenuBeforeClickEventHandler global::galbeTix.__dalnorenBrowser_Event.CustomMenuBeforeClick
+        {
+            add
+            {
+                this.add_CustomMenuBeforeClick(value);
+            }
+            remove
+            {
+                this.remove_CustomMenuBeforeClick(value);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_ClipboardCopyCompletedEventHandler global::galbeTix.__dalnorenBrowser_Event.ClipboardCopyCompleted
+        {
+            add
+            {
+                this.add_ClipboardCopyCompleted(value);
+            }
+            remove
+            {
+                this.remove_ClipboardCopyCompleted(value);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_ClipboardCopyBeforeBeginEventHandler global::galbeTix.__dalnorenBrowser_Event.ClipboardCopyBeforeBegin
+        {
+            add
+            {
+                this.add_ClipboardCopyBeforeBegin(value);
+            }
+            remove
+            {
+                this.remove_ClipboardCopyBeforeBegin(value);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_ViewerErrorEventHandler global::galbeTix.__dalnorenBrowser_Event.ViewerError
+        {
+            add
+            {
+                this.add_ViewerError(value);
+            }
+            remove
+            {
+                this.remove_ViewerError(value);
+            }
+        }
+        
+        event global::galbeTix.__dalnorenBrowser_FocusEventHandler global::galbeTix.__dalnorenBrowser_Event.Focus
+        {
+            add
+            {
+                this.add_Focus(value);
+            }
+            remove
+            {
+                this.remove_Focus(value);
+            }
+        }
+        
         public void add_Focus(global::galbeTix.__dalnorenBrowser_FocusEventHandler handler)
         {
             try

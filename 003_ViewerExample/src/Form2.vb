@@ -78,10 +78,11 @@ Public Class Form2
         If oBrowser.CurrentElement.id = "SubmitButton" Then
             'Capture the Focus - Dynamic Javascript Action
             m_Answer = "Your name : " & oBrowser.Document.getElementById("Question1").getAttribute("value", 0) & vbCrLf & "The Question : " & oBrowser.Document.getElementById("Question2").getAttribute("value", 0)
-            ' Hiding ends the caller's ShowDialog but keeps the form alive, so the caller can
-            ' still read Answer before closing it. For example, Answer holds "Your name : " plus
-            ' the typed text, a line break, then "The Question : Yes".
-            Me.Hide()
+            ' Setting DialogResult hides the form, which ends the caller's ShowDialog and re-enables
+            ' its owner (Hide alone leaves the owner disabled under Mono), but keeps the form alive,
+            ' so the caller can still read Answer before closing it. For example, Answer holds
+            ' "Your name : " plus the typed text, a line break, then "The Question : Yes".
+            Me.DialogResult = DialogResult.OK
         End If
     End Sub
 End Class
