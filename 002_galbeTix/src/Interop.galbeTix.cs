@@ -303,7 +303,6 @@ namespace galbeTix {
     /// point.
     /// </summary>
     [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(__dalnorenBrowser), typeof(__dalnorenBrowser_EventProvider))]
-    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public interface __dalnorenBrowser_Event {
         
         event __dalnorenBrowser_HTMLClickEventHandler HTMLClick;
