@@ -606,14 +606,17 @@ namespace ViewerStandIn
 
         public object getAttribute(string strAttributeName, int lFlags = 0)
         {
-            if (string.Equals(strAttributeName, "value", StringComparison.OrdinalIgnoreCase) && Control is TextBox)
+            if (string.Equals(strAttributeName, "value", StringComparison.OrdinalIgnoreCase))
             {
-                return Control.Text;
-            }
-            if (string.Equals(strAttributeName, "value", StringComparison.OrdinalIgnoreCase) && Control is ComboBox)
-            {
-                Element option = (Element)((ComboBox)Control).SelectedItem;
-                return option == null ? null : option.Attribute("value") ?? option.InnerText;
+                if (Control is TextBox)
+                {
+                    return Control.Text;
+                }
+                if (Control is ComboBox)
+                {
+                    Element option = (Element)((ComboBox)Control).SelectedItem;
+                    return option == null ? null : option.Attribute("value") ?? option.InnerText;
+                }
             }
             return Attribute(strAttributeName);
         }

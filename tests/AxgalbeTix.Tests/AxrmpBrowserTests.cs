@@ -141,10 +141,10 @@ namespace AxgalbeTix.Tests
         public void CustomRightClickMenu()
         {
             string one = "one", two = "two", text = "One", text2 = "Two";
-            bool enabled = true, unchecked_ = false, visible = true, hidden = false;
-            Assert.Equal(0, browser.MenuAdd(ref one, ref text, ref enabled, ref unchecked_, ref visible));
-            Assert.Equal(1, browser.MenuAdd(ref two, ref text2, ref enabled, ref unchecked_, ref visible));
-            browser.MenuChange(ref two, ref unchecked_, ref enabled, ref hidden);
+            bool enabled = true, notChecked = false, visible = true, hidden = false;
+            Assert.Equal(0, browser.MenuAdd(ref one, ref text, ref enabled, ref notChecked, ref visible));
+            Assert.Equal(1, browser.MenuAdd(ref two, ref text2, ref enabled, ref notChecked, ref visible));
+            browser.MenuChange(ref two, ref notChecked, ref enabled, ref hidden);
             int before = 0;
             __dalnorenBrowser_CustomMenuClickEvent clicked = null;
             browser.CustomMenuBeforeClick += delegate { before++; };
