@@ -76,7 +76,8 @@ namespace galbeTix
         
         /// <summary>
         /// Called by Dispose: unadvises every sink still in the list and releases the connection
-        /// point, under the same lock as the add and remove methods.
+        /// point, under the same lock as the add and remove methods. Like a finalizer, it lets no
+        /// exception out.
         /// </summary>
         private void Finalize()
         {
