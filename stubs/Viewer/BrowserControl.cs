@@ -32,7 +32,7 @@ namespace ViewerStandIn
         private readonly StringBuilder pageText = new StringBuilder();
         private Element root;
         private string head = "", body = "", baseHref = "", cssText = "", clipboardHtml = "";
-        private bool cssHttp;
+        private bool cssHttp, singleBorder;
         private int lastCookie, printed;
 
         public BrowserControl()
@@ -101,8 +101,22 @@ namespace ViewerStandIn
 
         ControlBorderStyle dalnorenBrowser.BorderStyle
         {
-            get { return BorderStyle == BorderStyle.FixedSingle ? ControlBorderStyle.vbSingle : ControlBorderStyle.vbNone; }
-            set { BorderStyle = value == ControlBorderStyle.vbSingle ? BorderStyle.FixedSingle : BorderStyle.None; }
+            get { return singleBorder ? ControlBorderStyle.vbSingle : ControlBorderStyle.vbNone; }
+            set
+            {
+                // Drawn here, not through UserControl.BorderStyle: under Mono that recreates the handle
+                // and leaves the page's old child windows on screen.
+                singleBorder = value == ControlBorderStyle.vbSingle;
+                Padding = new Padding(singleBorder ? 1 : 0);
+                Invalidate();
+            }
+        }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            if (singleBorder)
+                ControlPaint.DrawBorder(e.Graphics, ClientRectangle, ForeColor, ButtonBorderStyle.Solid);
         }
 
         public string get_DocumentTitle()

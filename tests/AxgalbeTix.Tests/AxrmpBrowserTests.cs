@@ -94,7 +94,8 @@ namespace AxgalbeTix.Tests
 
             browser.BorderStyle = ControlBorderStyle.vbSingle;
             Assert.Equal(ControlBorderStyle.vbSingle, browser.BorderStyle);
-            Assert.Equal(BorderStyle.FixedSingle, ((UserControl)Viewer).BorderStyle);
+            browser.BorderStyle = ControlBorderStyle.vbNone;
+            Assert.Equal(ControlBorderStyle.vbNone, browser.BorderStyle);
             Assert.Equal(Viewer.Handle.ToInt32(), browser.CtlHandle);
         }
 
