@@ -242,9 +242,10 @@ namespace galbeTix
                 int i;
                 // The count is read once. The loop stops right after its only RemoveAt, so the
                 // shifted indices are never read.
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
-                // With an empty list, or with no sink matching, the remove does nothing.
+                // With no list (before the first add or after the last remove), an empty list, or
+                // no sink matching, the remove does nothing.
                 if ((0 < limit))
                 {
                     for (
@@ -325,7 +326,7 @@ namespace galbeTix
                 global::System.Threading.Monitor.Enter(this);
                 int limit;
                 int i;
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
                 if ((0 < limit))
                 {
@@ -394,7 +395,7 @@ namespace galbeTix
                 global::System.Threading.Monitor.Enter(this);
                 int limit;
                 int i;
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
                 if ((0 < limit))
                 {
@@ -462,7 +463,7 @@ namespace galbeTix
                 global::System.Threading.Monitor.Enter(this);
                 int limit;
                 int i;
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
                 if ((0 < limit))
                 {
@@ -530,7 +531,7 @@ namespace galbeTix
                 global::System.Threading.Monitor.Enter(this);
                 int limit;
                 int i;
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
                 if ((0 < limit))
                 {
@@ -598,7 +599,7 @@ namespace galbeTix
                 global::System.Threading.Monitor.Enter(this);
                 int limit;
                 int i;
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
                 if ((0 < limit))
                 {
@@ -666,7 +667,7 @@ namespace galbeTix
                 global::System.Threading.Monitor.Enter(this);
                 int limit;
                 int i;
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
                 if ((0 < limit))
                 {
@@ -734,7 +735,7 @@ namespace galbeTix
                 global::System.Threading.Monitor.Enter(this);
                 int limit;
                 int i;
-                limit = m_aEventSinkHelpers.Count;
+                limit = ((m_aEventSinkHelpers != null) ? m_aEventSinkHelpers.Count : 0);
                 i = 0;
                 if ((0 < limit))
                 {

@@ -39,6 +39,7 @@ namespace galbeTix.Tests
         {
             __dalnorenBrowser_Event events = new __dalnorenBrowser_EventProvider(control);
             __dalnorenBrowser_ViewerErrorEventHandler first = Handler("first"), second = Handler("second");
+            events.ViewerError -= first;
             events.ViewerError += first;
             events.ViewerError += second;
             events.ViewerError -= first;
