@@ -61,15 +61,15 @@ namespace galbeTix
         }
 
         /// <summary>
-        /// TypeLibFunc(60) marks this accessor as hidden and restricted in the type library,
-        /// although it stays callable through its DispId.
+        /// The flags mark this accessor as bindable, with a request to edit before a set and a
+        /// change notice after it.
         /// </summary>
         [DispId(0x6803005E)]
         string bodyHTML
         {
-            [DispId(0x6803005E), MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.BStr)][TypeLibFunc(60)]
+            [DispId(0x6803005E), MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.BStr)][TypeLibFunc(TypeLibFuncFlags.FBindable | TypeLibFuncFlags.FRequestEdit | TypeLibFuncFlags.FDisplayBind | TypeLibFuncFlags.FDefaultBind)]
             get;
-            [DispId(0x6803005E), MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(60)]
+            [DispId(0x6803005E), MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FBindable | TypeLibFuncFlags.FRequestEdit | TypeLibFuncFlags.FDisplayBind | TypeLibFuncFlags.FDefaultBind)]
             [param: In, MarshalAs(UnmanagedType.BStr)]
             set;
         }
@@ -165,15 +165,15 @@ namespace galbeTix
             [In][Out][MarshalAs(UnmanagedType.BStr)] ref string sURL);
 
         /// <summary>
-        /// TypeLibFunc(1024) marks this accessor as non-browsable. The setter takes an MSHTML
+        /// FNonBrowsable hides this accessor from property browsers. The setter takes an MSHTML
         /// element interface.
         /// </summary>
         [DispId(0x68030057)]
         mshtml.IHTMLElement CurrentElement
         {
-            [DispId(0x68030057), TypeLibFunc(1024), MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.Interface)]
+            [DispId(0x68030057), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall)][return: MarshalAs(UnmanagedType.Interface)]
             get;
-            [DispId(0x68030057), TypeLibFunc(1024), MethodImpl(MethodImplOptions.InternalCall)]
+            [DispId(0x68030057), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall)]
             [param: In, MarshalAs(UnmanagedType.Interface)]
             set;
         }

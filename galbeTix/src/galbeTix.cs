@@ -8,7 +8,7 @@ namespace galbeTix
     /// Managed view of a native COM interface. Members are listed in native vtable order, and that
     /// order, the Guid and the dispatch ids all have to match the registered type library exactly.
     /// </summary>
-    [ComImport, TypeLibType((short) 16), Guid("2CD5821C-3369-4C9E-9AB3-6B9E7DBC11BC")]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FHidden), Guid("2CD5821C-3369-4C9E-9AB3-6B9E7DBC11BC")]
     public interface dalnorenBrowser___v1
     {
         /// <summary>
@@ -40,7 +40,7 @@ namespace galbeTix
         [DispId(0x6803005F)]
         mshtml.DispHTMLDocument Document { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005F)] [return: MarshalAs(UnmanagedType.Interface)] get; }
         [DispId(0x6803005E)]
-        string bodyHTML { [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc((short) 0x3c), DispId(0x6803005e)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc((short) 0x3c), DispId(0x6803005e)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        string bodyHTML { [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FBindable | TypeLibFuncFlags.FRequestEdit | TypeLibFuncFlags.FDisplayBind | TypeLibFuncFlags.FDefaultBind), DispId(0x6803005e)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FBindable | TypeLibFuncFlags.FRequestEdit | TypeLibFuncFlags.FDisplayBind | TypeLibFuncFlags.FDefaultBind), DispId(0x6803005e)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
         [DispId(0x6803005D)]
         bool CSSHttp { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005D)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005D)] [param: In] set; }
         [DispId(0x6803005C)]
@@ -70,7 +70,7 @@ namespace galbeTix
         /// come from a COM source the native side can use.
         /// </summary>
         [DispId(0x68030057)]
-        mshtml.IHTMLElement CurrentElement { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc((short) 0x400)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc((short) 0x400)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
+        mshtml.IHTMLElement CurrentElement { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
         [DispId(0x68030056)]
         bool ShowRightClickClipboardmenu { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030056)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030056)] [param: In] set; }
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6003007d)]
@@ -100,7 +100,7 @@ namespace galbeTix
     /// interface id, so one managed shape can bind to either native interface; a change to one
     /// declaration must be made in the other as well.
     /// </summary>
-    [ComImport, Guid("4BDCDE18-45D0-49EE-AD31-C6AA8840FD38"), TypeLibType((short) 16)]
+    [ComImport, Guid("4BDCDE18-45D0-49EE-AD31-C6AA8840FD38"), TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface dalnorenBrowser___v2
     {
         /// <summary>
@@ -122,7 +122,7 @@ namespace galbeTix
         [DispId(0x6803005F)]
         mshtml.DispHTMLDocument Document { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005F)] [return: MarshalAs(UnmanagedType.Interface)] get; }
         [DispId(0x6803005E)]
-        string bodyHTML { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005e), TypeLibFunc((short) 0x3c)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc((short) 0x3c), DispId(0x6803005e)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
+        string bodyHTML { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005e), TypeLibFunc(TypeLibFuncFlags.FBindable | TypeLibFuncFlags.FRequestEdit | TypeLibFuncFlags.FDisplayBind | TypeLibFuncFlags.FDefaultBind)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall), TypeLibFunc(TypeLibFuncFlags.FBindable | TypeLibFuncFlags.FRequestEdit | TypeLibFuncFlags.FDisplayBind | TypeLibFuncFlags.FDefaultBind), DispId(0x6803005e)] [param: In, MarshalAs(UnmanagedType.BStr)] set; }
         [DispId(0x6803005D)]
         bool CSSHttp { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005D)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6803005D)] [param: In] set; }
         [DispId(0x6803005C)]
@@ -144,7 +144,7 @@ namespace galbeTix
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6003007c)]
         void OpenURL([In, Out, MarshalAs(UnmanagedType.BStr)] ref string sURL);
         [DispId(0x68030057)]
-        mshtml.IHTMLElement CurrentElement { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc((short) 0x400)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc((short) 0x400)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
+        mshtml.IHTMLElement CurrentElement { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030057), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)] [param: In, MarshalAs(UnmanagedType.Interface)] set; }
         [DispId(0x68030056)]
         bool ShowRightClickClipboardmenu { [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030056)] get; [MethodImpl(MethodImplOptions.InternalCall), DispId(0x68030056)] [param: In] set; }
         [MethodImpl(MethodImplOptions.InternalCall), DispId(0x6003007d)]
