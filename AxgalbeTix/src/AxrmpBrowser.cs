@@ -40,7 +40,7 @@ namespace AxgalbeTix
 		/// <summary>The HTML document associated with this WebBrowser control. Read-only.</summary>
 		[Browsable(false)]
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027167)]
+        [DispId(1745027167)]
 		public virtual mshtml.DispHTMLDocument Document
 		{
 			get 
@@ -49,16 +49,14 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("Document", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				// Casts the component's document to the mshtml dispatch type. A different runtime
-				// type throws InvalidCastException.
-				return ((mshtml.DispHTMLDocument)(ocx.Document));
+				return ocx.Document;
 			}
 		}
 
 		/// <summary>The HTML body associated with this WebBrowser control. Read-Write.</summary>
 		[Bindable(BindableSupport.Default)]
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027166)]
+        [DispId(1745027166)]
 		public virtual string bodyHTML
 		{
 			get 
@@ -67,7 +65,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("bodyHTML", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((string)(ocx.bodyHTML));
+				return ocx.bodyHTML;
 			}
 			set 
 			{
@@ -81,7 +79,7 @@ namespace AxgalbeTix
 
 		/// <summary>Set this if you want to alter the original cssfile specified in the header of the HTML document. Read-Write.</summary>
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027165)]
+        [DispId(1745027165)]
 		public virtual bool CSSHttp
 		{
 			get 
@@ -90,7 +88,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("CSSHttp", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((bool)(ocx.CSSHttp));
+				return ocx.CSSHttp;
 			}
 			set 
 			{
@@ -104,7 +102,7 @@ namespace AxgalbeTix
 
 		/// <summary>Placeholder for the current CSS Text. Early binding allows you to change the CSSHTTP property. Read-Write.</summary>
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027164)]
+        [DispId(1745027164)]
 		public virtual string CSSText
 		{
 			get 
@@ -113,7 +111,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("CSSText", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((string)(ocx.CSSText));
+				return ocx.CSSText;
 			}
 			set 
 			{
@@ -127,7 +125,7 @@ namespace AxgalbeTix
 
 		/// <summary>The HTML file Base HREF to be used as base reference. Normally, use this Property only if you want to use relativ HMTL pages. See also dalnorenBrowser Property "allHTML". Read-Write.</summary>
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027163)]
+        [DispId(1745027163)]
 		public virtual string BaseHREF
 		{
 			get 
@@ -136,7 +134,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("BaseHREF", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((string)(ocx.BaseHREF));
+				return ocx.BaseHREF;
 			}
 			set 
 			{
@@ -150,7 +148,7 @@ namespace AxgalbeTix
 
 		/// <summary>The HTML content associated with this WebBrowser control. Read-write.</summary>
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027162)]
+        [DispId(1745027162)]
 		public virtual string allHTML
 		{
 			get 
@@ -159,7 +157,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("allHTML", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((string)(ocx.allHTML));
+				return ocx.allHTML;
 			}
 			set 
 			{
@@ -173,7 +171,7 @@ namespace AxgalbeTix
 
 		/// <summary>Set this to true, if you want to respond only to the messages not handled by the dalnorenBrowser Control. Read-Write.</summary>
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027161)]
+        [DispId(1745027161)]
 		public virtual bool RespondToEvents
 		{
 			get 
@@ -182,7 +180,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("RespondToEvents", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((bool)(ocx.RespondToEvents));
+				return ocx.RespondToEvents;
 			}
 			set 
 			{
@@ -196,7 +194,7 @@ namespace AxgalbeTix
 
 		/// <summary>Set this to true if you want to process MouseSelects and ClipboardCopyToggle. Read-Write.</summary>
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027160)]
+        [DispId(1745027160)]
 		public virtual bool AllowMouseSelect
 		{
 			get 
@@ -205,7 +203,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("AllowMouseSelect", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((bool)(ocx.AllowMouseSelect));
+				return ocx.AllowMouseSelect;
 			}
 			set 
 			{
@@ -220,7 +218,7 @@ namespace AxgalbeTix
 		/// <summary>Read/Write HTML element on which the mouse is located. Set to null explicitly if you want to clear it.</summary>
 		[Browsable(false)]
 		[DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027159)]
+        [DispId(1745027159)]
 		public virtual mshtml.IHTMLElement CurrentElement
 		{
 			get 
@@ -230,7 +228,7 @@ namespace AxgalbeTix
 					throw new AxHost.InvalidActiveXStateException("CurrentElement", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
 				// Setting this to null clears the current element, as the summary states.
-				return ((mshtml.IHTMLElement)(ocx.CurrentElement));
+				return ocx.CurrentElement;
 			}
 			set 
 			{
@@ -244,7 +242,7 @@ namespace AxgalbeTix
 
 		/// <summary>Set to false if you don't want to show the folowing menu items: Copy, Copy Image or Hyperlink, Add To favorites, View Source, Properties. (The menu shown, when you right click on the dalnorenBrowser Control). Read-Write/Default: True.</summary>
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027158)]
+        [DispId(1745027158)]
 		public virtual bool ShowRightClickClipboardmenu
 		{
 			get 
@@ -253,7 +251,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("ShowRightClickClipboardmenu", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-				return ((bool)(ocx.ShowRightClickClipboardmenu));
+				return ocx.ShowRightClickClipboardmenu;
 			}
 			set 
 			{
@@ -267,7 +265,7 @@ namespace AxgalbeTix
 
 		/// <summary>Handle of the dalnorenBrowser Control. Read-Only.</summary>
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027198)]
+        [DispId(1745027198)]
 		public virtual int CtlHandle
 		{
 			get 
@@ -284,7 +282,7 @@ namespace AxgalbeTix
 
 		/// <summary>Border type. Read-Write.0-None Border, 1-Single Border.</summary>
         [DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)]
-        [DispId((int)1745027199)]
+        [DispId(1745027199)]
 		public virtual galbeTix.ControlBorderStyle BorderStyle
 		{
 			get 
@@ -293,9 +291,7 @@ namespace AxgalbeTix
 				{
 					throw new AxHost.InvalidActiveXStateException("BorderStyle", AxHost.ActiveXInvokeKind.PropertyGet);
 				}
-                // The cast is a no-op if ocx.BorderStyle already returns ControlBorderStyle. The
-                // setter passes the enum straight through without a cast.
-                return ((galbeTix.ControlBorderStyle)(ocx.BorderStyle));
+                return ocx.BorderStyle;
 			}
 			set 
 			{
@@ -314,7 +310,7 @@ namespace AxgalbeTix
 			{
 				throw new AxHost.InvalidActiveXStateException("get_DocumentTitle", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			return ((string)(ocx.get_DocumentTitle()));
+			return ocx.get_DocumentTitle();
 		}
 
 		/// <summary>Set the Licence Key to unlock the OCX Control.</summary>
@@ -381,7 +377,7 @@ namespace AxgalbeTix
 			{
 				throw new AxHost.InvalidActiveXStateException("GetClipboardHTML", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			return ((string)(ocx.GetClipboardHTML()));
+			return ocx.GetClipboardHTML();
 		}
 
         /// <summary>Change the menu state of a custom menu. It changes always the submenu attached to the menubar item. Not all three possible parameter are necessary to use.</summary>
@@ -407,7 +403,7 @@ namespace AxgalbeTix
 				throw new AxHost.InvalidActiveXStateException("MenuRemove", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
 			// A bool result lets callers tell whether an item with this name was actually removed.
-			return ((bool)(ocx.MenuRemove(ref name)));
+			return ocx.MenuRemove(ref name);
 		}
 
 		/// <summary>Adds a custom menu item that is shown when you right click with your mouse over the dalnorenBrowser Control.</summary>
@@ -424,7 +420,7 @@ namespace AxgalbeTix
 			}
 			// The short result from the component is returned unchanged. Its meaning is defined by
 			// the component.
-			return ((short)(ocx.MenuAdd(ref name, ref menuText, ref enabled, ref @checked, ref visible)));
+			return ocx.MenuAdd(ref name, ref menuText, ref enabled, ref @checked, ref visible);
 		}
 
 		#region Events
@@ -753,8 +749,7 @@ namespace AxgalbeTix
 
         public virtual void Focus()
         {
-            System.EventArgs _e = new System.EventArgs();
-            parent.RaiseOnFocusEvent(parent, _e);
+            parent.RaiseOnFocusEvent(parent, new System.EventArgs());
         }
 
         /// <summary>
@@ -772,8 +767,7 @@ namespace AxgalbeTix
 
         public virtual void ClipboardCopyBeforeBegin()
         {
-            System.EventArgs _e = new System.EventArgs();
-            parent.RaiseOnClipboardCopyBeforeBegin(parent, _e);
+            parent.RaiseOnClipboardCopyBeforeBegin(parent, new System.EventArgs());
         }
 
         /// <summary>
@@ -789,8 +783,7 @@ namespace AxgalbeTix
 
         public virtual void CustomMenuBeforeClick()
         {
-            System.EventArgs _e = new System.EventArgs();
-            parent.RaiseOnCustomMenuBeforeClick(parent, _e);
+            parent.RaiseOnCustomMenuBeforeClick(parent, new System.EventArgs());
         }
 
         public virtual void CustomMenuClick(ref string name, ref short index, ref bool @checked, ref bool enabled)
@@ -805,14 +798,12 @@ namespace AxgalbeTix
 
         public virtual void HTMLRightClick()
         {
-            System.EventArgs _e = new System.EventArgs();
-            parent.RaiseOnHTMLRightClick(parent, _e);
+            parent.RaiseOnHTMLRightClick(parent, new System.EventArgs());
         }
 
         public virtual void HTMLClick()
         {
-            System.EventArgs _e = new System.EventArgs();
-            parent.RaiseOnHTMLClick(parent, _e);
+            parent.RaiseOnHTMLClick(parent, new System.EventArgs());
         }
     }// AxrmpBrowserEventMulticaster
     
