@@ -32,7 +32,7 @@ namespace galbeTix
                     7, 
                     182});
             this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out tmp);
-            this.m_ConnectionPoint = ((global::System.Runtime.InteropServices.UCOMIConnectionPoint)(tmp));
+            this.m_ConnectionPoint = tmp;
             // This replaces any earlier list. That is sound only because Init runs while no sinks
             // are registered.
             this.m_aEventSinkHelpers = new global::System.Collections.ArrayList();
