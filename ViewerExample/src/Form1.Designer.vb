@@ -19,30 +19,30 @@ Partial Class Form1
     'Do not modify it using the code editor.
     Friend WithEvents AxrmpBrowser1 As AxgalbeTix.AxrmpBrowser
     Friend WithEvents MainMenu1 As System.Windows.Forms.MainMenu
-    Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem4 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem5 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem7 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem10 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
-    Friend WithEvents MenuItem12 As System.Windows.Forms.MenuItem
+    Friend WithEvents FileMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents PrintMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents DynamicControlExampleMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents SeparatorMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents StyleSheetMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents SansSerifMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents SerifMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents OptionsMenuItem As System.Windows.Forms.MenuItem
+    Friend WithEvents AllowSelectionMenuItem As System.Windows.Forms.MenuItem
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Form1))
         Me.AxrmpBrowser1 = New AxgalbeTix.AxrmpBrowser
         Me.MainMenu1 = New System.Windows.Forms.MainMenu
-        Me.MenuItem1 = New System.Windows.Forms.MenuItem
-        Me.MenuItem4 = New System.Windows.Forms.MenuItem
-        Me.MenuItem5 = New System.Windows.Forms.MenuItem
-        Me.MenuItem6 = New System.Windows.Forms.MenuItem
-        Me.MenuItem7 = New System.Windows.Forms.MenuItem
-        Me.MenuItem8 = New System.Windows.Forms.MenuItem
-        Me.MenuItem9 = New System.Windows.Forms.MenuItem
-        Me.MenuItem10 = New System.Windows.Forms.MenuItem
-        Me.MenuItem11 = New System.Windows.Forms.MenuItem
-        Me.MenuItem12 = New System.Windows.Forms.MenuItem
+        Me.FileMenuItem = New System.Windows.Forms.MenuItem
+        Me.PrintMenuItem = New System.Windows.Forms.MenuItem
+        Me.DynamicControlExampleMenuItem = New System.Windows.Forms.MenuItem
+        Me.SeparatorMenuItem = New System.Windows.Forms.MenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.MenuItem
+        Me.StyleSheetMenuItem = New System.Windows.Forms.MenuItem
+        Me.SansSerifMenuItem = New System.Windows.Forms.MenuItem
+        Me.SerifMenuItem = New System.Windows.Forms.MenuItem
+        Me.OptionsMenuItem = New System.Windows.Forms.MenuItem
+        Me.AllowSelectionMenuItem = New System.Windows.Forms.MenuItem
         CType(Me.AxrmpBrowser1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -58,61 +58,61 @@ Partial Class Form1
         '
         'MainMenu1
         '
-        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem1, Me.MenuItem8, Me.MenuItem11})
+        Me.MainMenu1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.FileMenuItem, Me.StyleSheetMenuItem, Me.OptionsMenuItem})
         '
-        'MenuItem1
+        'FileMenuItem
         '
-        Me.MenuItem1.Index = 0
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem4, Me.MenuItem5, Me.MenuItem6, Me.MenuItem7})
-        Me.MenuItem1.Text = "&File"
+        Me.FileMenuItem.Index = 0
+        Me.FileMenuItem.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.PrintMenuItem, Me.DynamicControlExampleMenuItem, Me.SeparatorMenuItem, Me.ExitMenuItem})
+        Me.FileMenuItem.Text = "&File"
         '
-        'MenuItem4
+        'PrintMenuItem
         '
-        Me.MenuItem4.Index = 0
-        Me.MenuItem4.Text = "&Print"
+        Me.PrintMenuItem.Index = 0
+        Me.PrintMenuItem.Text = "&Print"
         '
-        'MenuItem5
+        'DynamicControlExampleMenuItem
         '
-        Me.MenuItem5.Index = 1
-        Me.MenuItem5.Text = "&Dynamic Control Example"
+        Me.DynamicControlExampleMenuItem.Index = 1
+        Me.DynamicControlExampleMenuItem.Text = "&Dynamic Control Example"
         '
-        'MenuItem6
+        'SeparatorMenuItem
         '
-        Me.MenuItem6.Index = 2
-        Me.MenuItem6.Text = "-"
+        Me.SeparatorMenuItem.Index = 2
+        Me.SeparatorMenuItem.Text = "-"
         '
-        'MenuItem7
+        'ExitMenuItem
         '
-        Me.MenuItem7.Index = 3
-        Me.MenuItem7.Text = "E&xit"
+        Me.ExitMenuItem.Index = 3
+        Me.ExitMenuItem.Text = "E&xit"
         '
-        'MenuItem8
+        'StyleSheetMenuItem
         '
-        Me.MenuItem8.Index = 1
-        Me.MenuItem8.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem9, Me.MenuItem10})
-        Me.MenuItem8.Text = "Style Sheet"
+        Me.StyleSheetMenuItem.Index = 1
+        Me.StyleSheetMenuItem.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.SansSerifMenuItem, Me.SerifMenuItem})
+        Me.StyleSheetMenuItem.Text = "Style Sheet"
         '
-        'MenuItem9
+        'SansSerifMenuItem
         '
-        Me.MenuItem9.Index = 0
-        Me.MenuItem9.Text = "Sans-Serif"
+        Me.SansSerifMenuItem.Index = 0
+        Me.SansSerifMenuItem.Text = "Sans-Serif"
         '
-        'MenuItem10
+        'SerifMenuItem
         '
-        Me.MenuItem10.Index = 1
-        Me.MenuItem10.Text = "Serif"
+        Me.SerifMenuItem.Index = 1
+        Me.SerifMenuItem.Text = "Serif"
         '
-        'MenuItem11
+        'OptionsMenuItem
         '
-        Me.MenuItem11.Index = 2
-        Me.MenuItem11.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem12})
-        Me.MenuItem11.Text = "Options"
+        Me.OptionsMenuItem.Index = 2
+        Me.OptionsMenuItem.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.AllowSelectionMenuItem})
+        Me.OptionsMenuItem.Text = "Options"
         '
-        'MenuItem12
+        'AllowSelectionMenuItem
         '
-        Me.MenuItem12.Checked = True
-        Me.MenuItem12.Index = 0
-        Me.MenuItem12.Text = "Allow Selection"
+        Me.AllowSelectionMenuItem.Checked = True
+        Me.AllowSelectionMenuItem.Index = 0
+        Me.AllowSelectionMenuItem.Text = "Allow Selection"
         '
         'Form1
         '

@@ -17,9 +17,9 @@ Public Class Form1
     Private Sub AxrmpBrowser1_HTMLClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AxrmpBrowser1.HTMLClick
         ' Only a click on the anchor named FormLink in the page below opens the questionnaire, and
         ' clicks anywhere else do nothing. Renaming that anchor silently breaks this check.
-        If AxrmpBrowser1.CurrentElement.getAttribute("Name", CType(0, Object)) = "FormLink" Then
-            Dim sQuestion As New Form2
-            With sQuestion
+        If AxrmpBrowser1.CurrentElement.getAttribute("Name", 0) = "FormLink" Then
+            Dim oQuestion As New Form2
+            With oQuestion
                 ' ShowDialog returns once Form2 hides itself after its CLOSE button is clicked. If
                 ' the dialog ends any other way, Answer is still the empty string.
                 .ShowDialog()
@@ -81,39 +81,39 @@ Public Class Form1
     End Sub
 
 
-    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
-        Dim sQuestion As New Form2
-        With sQuestion
+    Private Sub DynamicControlExampleMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DynamicControlExampleMenuItem.Click
+        Dim oQuestion As New Form2
+        With oQuestion
             ' This is the same dialog as the FormLink click, but here the answer is never shown.
             .ShowDialog()
             .Close()
         End With
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
+    Private Sub ExitMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+    Private Sub PrintMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintMenuItem.Click
         'Print the Document
         AxrmpBrowser1.printDocument(False)
     End Sub
 
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
+    Private Sub SansSerifMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SansSerifMenuItem.Click
         ' Unlike the sheet set at load, this one adds overflow:hidden, so body content past the
         ' control's edge is clipped instead of scrolled.
         AxrmpBrowser1.CSSText = "BODY {border:1px dashed green;margin:0;font-family:Verdana, Arial, Helvetica, sans-serif;overflow:hidden; font-size: .9em}"
 
     End Sub
 
-    Private Sub MenuItem10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem10.Click
+    Private Sub SerifMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SerifMenuItem.Click
         AxrmpBrowser1.CSSText = "BODY {border:1px dashed green;margin:0;font-family:Times New Roman,serif;overflow:hidden; font-size: .9em}"
     End Sub
 
-    Private Sub MenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem12.Click
+    Private Sub AllowSelectionMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllowSelectionMenuItem.Click
         ' The menu tick is flipped separately from the property, so the two agree only while they
         ' start in step. The designer starts the tick checked.
         AxrmpBrowser1.AllowMouseSelect = Not (AxrmpBrowser1.AllowMouseSelect)
-        MenuItem12.Checked = Not (MenuItem12.Checked)
+        AllowSelectionMenuItem.Checked = Not (AllowSelectionMenuItem.Checked)
     End Sub
 End Class
