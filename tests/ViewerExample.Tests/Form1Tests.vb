@@ -8,6 +8,7 @@ Public Class Form1Tests
 
     Private ReadOnly form As New Form1
     Private ReadOnly timers As New List(Of Timer)
+    Private questionsShown As Boolean
 
     Public Sub New()
         form.Show()
@@ -58,6 +59,7 @@ Public Class Form1Tests
     Private Function Questionnaire(name As String, choice As String, start As Action) As String
         Dim message As String = Nothing
         WhenOpen("Form2", Sub(questions)
+                              questionsShown = True
                               Find(Of TextBox)(questions).Text = name
                               Dim combo As ComboBox = Find(Of ComboBox)(questions)
                               combo.SelectedIndex = combo.FindStringExact(choice)
@@ -105,10 +107,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub DynamicControlExampleDoesNotShowTheAnswer()
-        Dim shown As Boolean = False
-        WhenOpen("Form2", Sub(questions) shown = True)
         Assert.Null(Questionnaire("Bob", "No", Sub() form.Menu.MenuItems(0).MenuItems(1).PerformClick()))
-        Assert.True(shown)
+        Assert.True(questionsShown)
     End Sub
 
     <Fact>
